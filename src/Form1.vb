@@ -229,11 +229,8 @@ Public Class Form1
                 STFlag = False
             End If
 
-            ' Only these three exact attribute sets count as a file. Any other combination is
-            ' passed to addDirect as a directory.
-            If di.Attributes = IO.FileAttributes.Archive Or _
-            di.Attributes = IO.FileAttributes.Archive + IO.FileAttributes.Hidden + IO.FileAttributes.System Or _
-            di.Attributes = IO.FileAttributes.Archive + IO.FileAttributes.Hidden + IO.FileAttributes.System + IO.FileAttributes.ReadOnly Then
+            ' Any item without the Directory attribute counts as a file. Folders go to addDirect.
+            If (di.Attributes And IO.FileAttributes.Directory) = 0 Then
                 If TGet < 3 Then
                     'ファイル
                     Call addFileToC(DirNames(i))

@@ -1,0 +1,156 @@
+' Excel のオートメーション（COM）の代わり（置き換え）。Form1.Excelout が呼ぶメンバーだけを持ち、
+' ブックは NPOI でメモリ上に持って、SaveAs で本物の .xls を書き出す。
+Imports NPOI.HSSF.UserModel
+Imports NPOI.SS.UserModel
+
+Namespace Excel
+
+    Public Class Application
+        Public Property Visible As Boolean
+        Public Property DisplayAlerts As Boolean = True
+        Public ReadOnly Property Workbooks As New Workbooks
+
+        Public Sub Quit()
+        End Sub
+    End Class
+
+    Public Class Workbooks
+        Public Function Add() As Workbook
+            Return New Workbook
+        End Function
+    End Class
+
+    Public Class Workbook
+        Private ReadOnly Book As New HSSFWorkbook
+        Public ReadOnly Property Worksheets As New Sheets
+
+        Public Sub New()
+            Worksheets.Items.Add(New Worksheet(Book.CreateSheet("Sheet1")))
+        End Sub
+
+        Public Sub Close(Optional ByVal SaveChanges As Object = Nothing)
+            Book.Close()
+        End Sub
+    End Class
+
+    Public Class Sheets
+        Friend ReadOnly Items As New List(Of Worksheet)
+
+        '番号は 1 から
+        Public Function Item(ByVal Index As Object) As Worksheet
+            Return Items(CInt(Index) - 1)
+        End Function
+    End Class
+
+    Public Class Worksheet
+        Private ReadOnly Sheet As ISheet
+        Public ReadOnly Property Hyperlinks As Hyperlinks
+        Public ReadOnly Property Cells As Range
+
+        Friend Sub New(ByVal Sheet As ISheet)
+            Me.Sheet = Sheet
+            Hyperlinks = New Hyperlinks(Sheet)
+            Cells = New Range(Sheet, 0, 0, 65536, 256)
+        End Sub
+
+        '"A1:Z10" の形のアドレス
+        Public ReadOnly Property Range(ByVal Cell1 As String) As Range
+            Get
+                Dim First = New NPOI.SS.Util.CellReference(Cell1.Split(":"c)(0))
+                Dim Last = New NPOI.SS.Util.CellReference(Cell1.Split(":"c).Last)
+                Return New Range(Sheet, First.Row, First.Col, Last.Row - First.Row + 1, Last.Col - First.Col + 1)
+            End Get
+        End Property
+
+        Public Sub SaveAs(ByVal Filename As String)
+            Using fs As New IO.FileStream(Filename, IO.FileMode.Create)
+                Sheet.Workbook.Write(fs)
+            End Using
+        End Sub
+    End Class
+
+    Public Class Range
+        Private ReadOnly Sheet As ISheet
+        Private ReadOnly Row, Col, Rows, Cols As Integer
+
+        Friend Sub New(ByVal Sheet As ISheet, ByVal Row As Integer, ByVal Col As Integer, ByVal Rows As Integer, ByVal Cols As Integer)
+            Me.Sheet = Sheet
+            Me.Row = Row
+            Me.Col = Col
+            Me.Rows = Rows
+            Me.Cols = Cols
+        End Sub
+
+        '範囲の中の 1 セル（行・列とも 1 から）
+        Default Public ReadOnly Property Item(ByVal RowIndex As Integer, ByVal ColumnIndex As Integer) As Range
+            Get
+                Return New Range(Sheet, Row + RowIndex - 1, Col + ColumnIndex - 1, 1, 1)
+            End Get
+        End Property
+
+        '2 次元配列は左上から範囲に収まる分だけ、ほかの値は範囲の全セルに入れる。空の値はセルを作らない
+        Public WriteOnly Property Value As Object
+            Set(ByVal Values As Object)
+                For i = 0 To Rows - 1
+                    For j = 0 To Cols - 1
+                        If TypeOf Values Is Object(,) Then
+                            If i > UBound(Values, 1) Or j > UBound(Values, 2) Then Continue For
+                            SetCell(i, j, Values(i, j))
+                        Else
+                            SetCell(i, j, Values)
+                        End If
+                    Next
+                Next
+            End Set
+        End Property
+
+        Private Sub SetCell(ByVal i As Integer, ByVal j As Integer, ByVal V As Object)
+            If V Is Nothing OrElse TypeOf V Is String AndAlso V = "" Then Exit Sub
+            Dim C = Cell(i, j)
+            If TypeOf V Is Date Then
+                C.SetCellValue(CDate(V))
+                Dim St = Sheet.Workbook.CreateCellStyle()
+                St.DataFormat = Sheet.Workbook.CreateDataFormat().GetFormat("yyyy/m/d h:mm")
+                C.CellStyle = St
+            ElseIf TypeOf V Is String Then
+                C.SetCellValue(CStr(V))
+            ElseIf IsNumeric(V) Then
+                C.SetCellValue(CDbl(V))
+            Else
+                C.SetCellValue(CStr(V))
+            End If
+        End Sub
+
+        Friend Function Cell(ByVal i As Integer, ByVal j As Integer) As ICell
+            Dim R = If(Sheet.GetRow(Row + i), Sheet.CreateRow(Row + i))
+            Return If(R.GetCell(Col + j), R.CreateCell(Col + j))
+        End Function
+    End Class
+
+    Public Class Hyperlinks
+        Private ReadOnly Sheet As ISheet
+
+        Friend Sub New(ByVal Sheet As ISheet)
+            Me.Sheet = Sheet
+        End Sub
+
+        'Excel と同じく Address の "#" より後ろはブック内の場所（サブアドレス）として扱う。
+        'ScreenTip は NPOI の .xls に書く手段がないので保存されない
+        Public Function Add(ByVal Anchor As Object, ByVal Address As String, Optional ByVal SubAddress As Object = Nothing, _
+                            Optional ByVal ScreenTip As Object = Nothing, Optional ByVal TextToDisplay As Object = Nothing) As Object
+            Dim Link As New HSSFHyperlink(HyperlinkType.File)
+            Dim Parts = Address.Split(New Char() {"#"c}, 2)
+            Link.Address = Parts(0)
+            If Parts.Length > 1 Then Link.TextMark = Parts(1)
+            If SubAddress IsNot Nothing Then Link.TextMark = CStr(SubAddress)
+            Dim C As ICell = CType(Anchor, Range).Cell(0, 0)
+            If TextToDisplay IsNot Nothing Then
+                C.SetCellValue(CStr(TextToDisplay))
+                Link.Label = CStr(TextToDisplay)
+            End If
+            C.Hyperlink = Link
+            Return Link
+        End Function
+    End Class
+
+End Namespace
