@@ -604,9 +604,9 @@ Public Class Form1
         ' Depth is the number of "\" in FullPath plus one. For example, "Top\Sub\file.txt" gives
         ' 3. A node text that itself contains "\" counts as an extra level.
         Do
-            wk = WorkNode.FullPath.Length
             WorkNode = WorkNode.NextVisibleNode
             If WorkNode Is Nothing Then Exit Do
+            wk = WorkNode.FullPath.Length
             xx = 1
             For Wkx = 1 To wk
                 If Mid(WorkNode.FullPath, Wkx, 1) = "\" Then xx += 1

@@ -28,10 +28,15 @@ Namespace ADODB
         End Sub
 
         Public Function OpenSchema(ByVal Schema As SchemaEnum) As Recordset
-            Dim Tables As New Recordset
+            Dim Names As New List(Of String)
             For i = 0 To Book.NumberOfSheets - 1
                 Dim Name = Book.GetSheetName(i) & "$"
-                If Name.Contains(" ") Then Name = "'" & Name & "'"
+                Names.Add(If(Name.Contains(" "), "'" & Name & "'", Name))
+            Next
+            'OLE DB の TABLES は名前の順に並ぶ
+            Names.Sort(StringComparer.Ordinal)
+            Dim Tables As New Recordset
+            For Each Name In Names
                 Tables.Rows.Add(New Dictionary(Of String, Object) From {{"TABLE_NAME", Name}})
             Next
             Return Tables

@@ -141,8 +141,13 @@ Namespace Excel
             Dim Link As New HSSFHyperlink(HyperlinkType.File)
             Dim Parts = Address.Split(New Char() {"#"c}, 2)
             Link.Address = Parts(0)
-            If Parts.Length > 1 Then Link.TextMark = Parts(1)
-            If SubAddress IsNot Nothing Then Link.TextMark = CStr(SubAddress)
+            If Parts.Length > 1 Then SubAddress = Parts(1)
+            If SubAddress IsNot Nothing Then
+                Link.TextMark = CStr(SubAddress)
+                'NPOI はリンクの設定に「場所あり」（HLINK_PLACE = &H8）が無いとサブアドレスを書き出さない
+                Dim Opts = GetType(NPOI.HSSF.Record.HyperlinkRecord).GetField("_linkOpts", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Opts.SetValue(Link.record, CInt(Opts.GetValue(Link.record)) Or &H8)
+            End If
             Dim C As ICell = CType(Anchor, Range).Cell(0, 0)
             If TextToDisplay IsNot Nothing Then
                 C.SetCellValue(CStr(TextToDisplay))

@@ -27,10 +27,13 @@ Module Harness
                    If Path Is Nothing Then M.DialogResult = DialogResult.Cancel : Exit Sub
                    If TypeOf Owner Is FolderBrowserDialog Then
                        CType(Owner, FolderBrowserDialog).SelectedPath = Path
+                       M.DialogResult = DialogResult.OK
                    Else
-                       CType(Owner, FileDialog).FileName = Path
+                       '利用者と同じく、ファイル名の欄に入力して保存ボタンを押す
+                       Dim Field = Function(Name As String) GetType(FileDialog).GetField(Name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Owner)
+                       CType(Field("fileNameComboBox"), ComboBox).Text = Path
+                       CType(Field("openSaveButton"), Button).PerformClick()
                    End If
-                   M.DialogResult = DialogResult.OK
                End Sub)
     End Sub
 
