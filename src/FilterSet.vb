@@ -21,6 +21,10 @@ Public Class FilterSet
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         DataGridView1.EndEdit()
         BindingContext(Filters1, "FilterExs").EndCurrentEdit()
+        ' 拡張子の入っていない行（一覧の入力用の空行など）は保存しない
+        For Each Row As DataRow In Filters1.FilterExs.Select("Exe IS NULL OR Exe = ''")
+            Row.Delete()
+        Next
         Filters1.WriteXml(Fil_Path)
         Close()
     End Sub
