@@ -473,6 +473,7 @@ Partial Class Form1
         'Form1
         '
         Me.AllowDrop = True
+        Me.AutoScale = False
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.ClientSize = New System.Drawing.Size(482, 477)
         Me.Controls.Add(Me.Label5)
