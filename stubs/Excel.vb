@@ -43,14 +43,18 @@ Namespace Excel
     End Class
 
     Public Class Worksheet
-        Private ReadOnly Sheet As ISheet
+        Friend ReadOnly Sheet As ISheet
+        '.xls はブックに 4000 までしか書式を持てないので、日付の書式は 1 つを使い回す
+        Friend ReadOnly DateStyle As ICellStyle
         Public ReadOnly Property Hyperlinks As Hyperlinks
         Public ReadOnly Property Cells As Range
 
         Friend Sub New(ByVal Sheet As ISheet)
             Me.Sheet = Sheet
-            Hyperlinks = New Hyperlinks(Sheet)
-            Cells = New Range(Sheet, 0, 0, 65536, 256)
+            DateStyle = Sheet.Workbook.CreateCellStyle()
+            DateStyle.DataFormat = Sheet.Workbook.CreateDataFormat().GetFormat("yyyy/m/d h:mm")
+            Hyperlinks = New Hyperlinks()
+            Cells = New Range(Me, 0, 0, 65536, 256)
         End Sub
 
         '"A1:Z10" の形のアドレス
@@ -58,7 +62,7 @@ Namespace Excel
             Get
                 Dim First = New NPOI.SS.Util.CellReference(Cell1.Split(":"c)(0))
                 Dim Last = New NPOI.SS.Util.CellReference(Cell1.Split(":"c).Last)
-                Return New Range(Sheet, First.Row, First.Col, Last.Row - First.Row + 1, Last.Col - First.Col + 1)
+                Return New Range(Me, First.Row, First.Col, Last.Row - First.Row + 1, Last.Col - First.Col + 1)
             End Get
         End Property
 
@@ -70,11 +74,11 @@ Namespace Excel
     End Class
 
     Public Class Range
-        Private ReadOnly Sheet As ISheet
+        Private ReadOnly Owner As Worksheet
         Private ReadOnly Row, Col, Rows, Cols As Integer
 
-        Friend Sub New(ByVal Sheet As ISheet, ByVal Row As Integer, ByVal Col As Integer, ByVal Rows As Integer, ByVal Cols As Integer)
-            Me.Sheet = Sheet
+        Friend Sub New(ByVal Owner As Worksheet, ByVal Row As Integer, ByVal Col As Integer, ByVal Rows As Integer, ByVal Cols As Integer)
+            Me.Owner = Owner
             Me.Row = Row
             Me.Col = Col
             Me.Rows = Rows
@@ -84,7 +88,7 @@ Namespace Excel
         '範囲の中の 1 セル（行・列とも 1 から）
         Default Public ReadOnly Property Item(ByVal RowIndex As Integer, ByVal ColumnIndex As Integer) As Range
             Get
-                Return New Range(Sheet, Row + RowIndex - 1, Col + ColumnIndex - 1, 1, 1)
+                Return New Range(Owner, Row + RowIndex - 1, Col + ColumnIndex - 1, 1, 1)
             End Get
         End Property
 
@@ -109,9 +113,7 @@ Namespace Excel
             Dim C = Cell(i, j)
             If TypeOf V Is Date Then
                 C.SetCellValue(CDate(V))
-                Dim St = Sheet.Workbook.CreateCellStyle()
-                St.DataFormat = Sheet.Workbook.CreateDataFormat().GetFormat("yyyy/m/d h:mm")
-                C.CellStyle = St
+                C.CellStyle = Owner.DateStyle
             ElseIf TypeOf V Is String Then
                 C.SetCellValue(CStr(V))
             ElseIf IsNumeric(V) Then
@@ -122,18 +124,12 @@ Namespace Excel
         End Sub
 
         Friend Function Cell(ByVal i As Integer, ByVal j As Integer) As ICell
-            Dim R = If(Sheet.GetRow(Row + i), Sheet.CreateRow(Row + i))
+            Dim R = If(Owner.Sheet.GetRow(Row + i), Owner.Sheet.CreateRow(Row + i))
             Return If(R.GetCell(Col + j), R.CreateCell(Col + j))
         End Function
     End Class
 
     Public Class Hyperlinks
-        Private ReadOnly Sheet As ISheet
-
-        Friend Sub New(ByVal Sheet As ISheet)
-            Me.Sheet = Sheet
-        End Sub
-
         'Excel と同じく Address の "#" より後ろはブック内の場所（サブアドレス）として扱う。
         'ScreenTip は NPOI の .xls に書く手段がないので保存されない
         Public Function Add(ByVal Anchor As Object, ByVal Address As String, Optional ByVal SubAddress As Object = Nothing, _

@@ -1,14 +1,6 @@
 '設定・取込フィルタ・拡大表示・フォルダチェックの各画面（Form1 のボタンから）
 Public Class DialogTests
 
-    Private Shared Function Csv(ByVal F As EvreDor.Form1, ByVal Path As String) As String()
-        F.ComboBox2.SelectedIndex = 0
-        Choose(Path)
-        Reply(DialogResult.No)
-        F.Button1.PerformClick()
-        Return IO.File.ReadAllLines(Path, Text.Encoding.GetEncoding(932))
-    End Function
-
     <Fact>
     Public Sub SettingChangesColumnsAndCancelKeepsFile()
         Dim D = TempDir()
@@ -26,7 +18,8 @@ Public Class DialogTests
                                          S.Button1.PerformClick()
                                      End Sub)
                               F.Button8.PerformClick()
-                              Dim Lines = Csv(F, D & "/out.csv")
+                              Export(F, 0, D & "/out.csv")
+                              Dim Lines = IO.File.ReadAllLines(D & "/out.csv", Text.Encoding.GetEncoding(932))
                               Assert.Equal("ファイル名称,,,サイズ,種類,最終更新日付", Lines(0))
                               Assert.StartsWith("　　└──,a.txt,,2.93 KB,txt,", Lines(2))
                               Dim Before = IO.File.ReadAllText(AppDir & "/Sets.xml")

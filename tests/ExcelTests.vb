@@ -45,10 +45,7 @@ Public Class ExcelTests
         MakeBook(D & "/Top/Sub/b.xls", "Sheet1")
         Run({D & "/Top"}, Sub(F)
                               For Each Choice In {3, 4, 5}
-                                  F.ComboBox2.SelectedIndex = Choice
-                                  Choose(D & "/out" & Choice & ".xls")
-                                  Reply(DialogResult.No)
-                                  F.Button1.PerformClick()
+                                  Export(F, Choice, D & "/out" & Choice & ".xls")
                               Next
                               Dim Sheet = ReadSheet(D & "/out3.xls")
                               'ツリーは CSV と同じセル：深さ 4 なので情報の列は 5 列目（F）から
@@ -71,6 +68,20 @@ Public Class ExcelTests
                               Link = CType(Sheet.GetRow(5).GetCell(3).Hyperlink, HSSFHyperlink)
                               Assert.Equal({"Top\Sub\b.xls\Sheet1", "Sheet1!A1"}, {Link.Address, Link.TextMark})
                               Assert.Equal("Sheet1", Text(Sheet, 5, 3))
+                          End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExportLargeTreeToExcel()
+        '.xls の書式は 4000 まで：日付のセルが多くても書き出せる
+        Dim D = TempDir()
+        IO.Directory.CreateDirectory(D & "/Top")
+        For i = 1 To 1400
+            IO.File.WriteAllText(D & "/Top/f" & i & ".txt", "")
+        Next
+        Run({D & "/Top"}, Sub(F)
+                              Export(F, 3, D & "/big.xls")
+                              Assert.Equal(1401, ReadSheet(D & "/big.xls").LastRowNum)
                           End Sub)
     End Sub
 

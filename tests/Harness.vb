@@ -37,6 +37,14 @@ Module Harness
                End Sub)
     End Sub
 
+    'ツリーを出力する：出力形式を選び、保存先を答え、「作成したファイルを起動しますか？」には いいえ
+    Public Sub Export(ByVal F As EvreDor.Form1, ByVal Choice As Integer, ByVal Path As String)
+        F.ComboBox2.SelectedIndex = Choice
+        Choose(Path)
+        Reply(DialogResult.No)
+        F.Button1.PerformClick()
+    End Sub
+
     '設定ファイルを元に戻し、ReadMe 表示済み（FUP あり）の状態から Sub Main で起動して Body を実行する
     Public Sub Run(ByVal Args() As String, ByVal Body As Action(Of EvreDor.Form1), Optional ByVal Prepare As Action = Nothing)
         IO.File.Copy(AppDir & "/Sets.default.xml", AppDir & "/Sets.xml", True)

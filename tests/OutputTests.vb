@@ -10,10 +10,7 @@ Public Class OutputTests
     End Function
 
     Private Shared Function Save(ByVal F As EvreDor.Form1, ByVal Choice As Integer, ByVal Path As String) As String()
-        F.ComboBox2.SelectedIndex = Choice
-        Choose(Path)
-        Reply(DialogResult.No)
-        F.Button1.PerformClick()
+        Export(F, Choice, Path)
         Return IO.File.ReadAllLines(Path, Text.Encoding.GetEncoding(932))
     End Function
 
