@@ -39,8 +39,6 @@ Partial Class FilterSet
         '
         Me.DataGridView1.AutoGenerateColumns = False
         Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ExeColumn, Me.FlagColumn})
-        Me.DataGridView1.DataMember = "FilterExs"
-        Me.DataGridView1.DataSource = Me.Filters1
         Me.DataGridView1.Location = New System.Drawing.Point(8, 40)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.RowHeadersWidth = 24

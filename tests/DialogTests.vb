@@ -41,20 +41,29 @@ Public Class DialogTests
             IO.File.WriteAllText(D & "/Top/" & Name, Name)
         Next
         Run({}, Sub(F)
+                    '利用者と同じく一覧の入力行に打ち込む：TXT は取り込むにチェックして次の行へ、csv は入力中のまま OK
                     Answer(Sub(M)
-                               Dim S = CType(M, EvreDor.FilterSet)
-                               S.Filters1.FilterExs.AddFilterExsRow("TXT", True)
-                               S.Filters1.FilterExs.AddFilterExsRow("csv", False)
-                               S.Button1.PerformClick()
+                               Dim G = CType(M, EvreDor.FilterSet).DataGridView1
+                               For Each Exe In {"TXT", "csv"}
+                                   G.CurrentCell = G(0, G.NewRowIndex)
+                                   G.BeginEdit(True)
+                                   G.EditingControl.Text = Exe
+                                   If Exe = "TXT" Then G.CurrentCell = G(1, G.CurrentCellAddress.Y) : G.CurrentCell.Value = True
+                               Next
+                               CType(M, EvreDor.FilterSet).Button1.PerformClick()
                            End Sub)
                     F.Button11.PerformClick()
                     Dim Saved = IO.File.ReadAllText(AppDir & "/Filters.xml")
-                    'キャンセルは何も変えない
+                    'もう一度開くと保存した行が並ぶ。キャンセルは何も変えない
+                    Dim Shown As String = Nothing
                     Answer(Sub(M)
-                               CType(M, EvreDor.FilterSet).Filters1.FilterExs.AddFilterExsRow("log", True)
+                               Dim G = CType(M, EvreDor.FilterSet).DataGridView1
+                               Shown = String.Join(",", G.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & "/" & r.Cells(1).Value))
+                               G.Rows.Add("log", True)
                                CType(M, EvreDor.FilterSet).Button2.PerformClick()
                            End Sub)
                     F.Button11.PerformClick()
+                    Assert.Equal("TXT/True,csv/False,/", Shown)
                     Assert.Equal(Saved, IO.File.ReadAllText(AppDir & "/Filters.xml"))
                     F.CheckBox1.Checked = True
                     Drop(F, F.MenuItem12, D & "/Top")
