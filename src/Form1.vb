@@ -1145,10 +1145,10 @@ Public Class Form1
 
         TreeView1.BeginUpdate()
 
-        ' After ExpandAll, a node that is still not expanded has no children, so the simpler
-        ' message is shown.
+        ' ExpandAll shows the items that go with the node. A node without children gets the
+        ' simpler message.
         TreeView1.SelectedNode.ExpandAll()
-        If TreeView1.SelectedNode.IsExpanded = False Then
+        If TreeView1.SelectedNode.Nodes.Count = 0 Then
             If MsgBox("『" & TreeView1.SelectedNode.Text & "』を削除します。", MsgBoxStyle.OkCancel, "確認") = MsgBoxResult.Ok Then
                 TreeView1.SelectedNode.Remove()
             End If

@@ -40,7 +40,11 @@ Public Class TreeTests
                                             F.TreeView1.SelectedNode = Top.Nodes(3)
                                             F.MenuItem9.PerformClick()
                                             Assert.Equal("Top(A)[b.txt(B)[新規ノード(D)],メモ(D),新規ノード(D),a.txt(B)]", Shape(F.TreeView1.Nodes))
-                                            '削除：キャンセルでは消えず、子のあるノードは別の確認。空になるとメニューが使えなくなる
+                                            '削除：子の無いノードはそのまま確認、キャンセルでは消えず、子のあるノードは別の確認。空になるとメニューが使えなくなる
+                                            F.TreeView1.SelectedNode = Top.Nodes(3)
+                                            Reply(DialogResult.OK)
+                                            F.MenuItem5.PerformClick()
+                                            Assert.Equal(3, Top.Nodes.Count)
                                             F.TreeView1.SelectedNode = Top
                                             Reply(DialogResult.Cancel)
                                             F.MenuItem5.PerformClick()
@@ -48,7 +52,7 @@ Public Class TreeTests
                                             Reply(DialogResult.OK)
                                             F.MenuItem5.PerformClick()
                                             Assert.Equal({"移動先を選択し、【右クリック→ここに移動】を実行して下さい", "移動先を選択し、【右クリック→ここに移動】を実行して下さい",
-                                                          "『Top』以下の項目も削除されます", "『Top』以下の項目も削除されます"}, Messages)
+                                                          "『a.txt』を削除します。", "『Top』以下の項目も削除されます", "『Top』以下の項目も削除されます"}, Messages)
                                             Assert.Equal(0, F.TreeView1.Nodes.Count)
                                             Assert.Equal({False, False, False}, {F.MenuItem1.Enabled, F.MenuItem5.Enabled, F.MenuItem6.Enabled})
                                         End Sub)
