@@ -532,6 +532,10 @@ Public Class Form1
         Dim MDx As Integer
         Dim NodeCnt As Integer
 
+        If TreeView1.Nodes.Count = 0 Then
+            Exit Sub
+        End If
+
         TOut = ComboBox2.SelectedIndex + 1
         Select Case TOut
             Case 1
@@ -859,13 +863,13 @@ Public Class Form1
                             strR = "<TR><TD>"
                             j = 0
                             For j = 0 To MDx
-                                strR &= CStr(Strs(i, j))
+                                strR &= System.Web.HttpUtility.HtmlEncode(CStr(Strs(i, j)))
                             Next
                             strR &= "</TD>"
 
                             j = 0
                             For j = 0 To ijx
-                                strR &= "<TD>" & CStr(Strs(i, MDx + j + 1)) & "</TD>"
+                                strR &= "<TD>" & System.Web.HttpUtility.HtmlEncode(CStr(Strs(i, MDx + j + 1))) & "</TD>"
                             Next
 
                             strR &= "</TR>"
@@ -1057,6 +1061,7 @@ Public Class Form1
             '連続する移動への対応
             If TreeView1.SelectedNode.Parent.Text = MoveNode.Text Then Exit Sub
             If TreeView1.SelectedNode.Parent.Parent.Text = MoveNode.Text Then Exit Sub
+            If TreeView1.SelectedNode.FullPath.StartsWith(MoveNode.FullPath & TreeView1.PathSeparator) Then Exit Sub
         Catch ex As Exception
 
         End Try
@@ -1115,6 +1120,7 @@ Public Class Form1
             '連続する移動への対応
             If TreeView1.SelectedNode.Parent.Text = MoveNode.Text Then Exit Sub
             If TreeView1.SelectedNode.Parent.Parent.Text = MoveNode.Text Then Exit Sub
+            If TreeView1.SelectedNode.FullPath.StartsWith(MoveNode.FullPath & TreeView1.PathSeparator) Then Exit Sub
         Catch ex As Exception
         End Try
 
@@ -1249,7 +1255,7 @@ Public Class Form1
 
         TreeView1.CollapseAll()
         '一番上のノードに戻す
-        topnode = TreeView1.TopNode
+        topnode = If(TreeView1.Nodes.Count > 0, TreeView1.Nodes(0), Nothing)
         TreeView1.SelectedNode = topnode
         TreeView1.ExpandAll()
 
@@ -1866,7 +1872,7 @@ Public Class Form1
         Dim Tvnode As New TreeNode
         Dim CurNode As New TreeNode
 
-        CurNode = TreeView1.TopNode
+        CurNode = TreeView1.Nodes(0)
         TreeView1.SelectedNode = CurNode
 
         ' With everything collapsed, NextVisibleNode visits only roots. Each clone carries its

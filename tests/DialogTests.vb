@@ -80,15 +80,17 @@ Public Class DialogTests
         Dim D = TempDir()
         IO.Directory.CreateDirectory(D & "/Top/Sub")
         IO.File.WriteAllText(D & "/Top/Sub/a.txt", "a")
-        Run({D & "/Top"}, Sub(F)
+        Run({D & "/Top"}.Concat(ManyFiles(30)).ToArray, Sub(F)
+                              '一覧をスクロールしていても、すべてのルートを写す
+                              F.TreeView1.TopNode = F.TreeView1.Nodes(30)
                               Dim Seen As String = Nothing
                               Dim Images, Size As Integer
                               Answer(Sub(M)
                                          Dim B = CType(M, EvreDor.bigf)
+                                         M.Close()
                                          Seen = Shape(B.TreeView1.Nodes) & B.TreeView1.Nodes(0).Nodes(0).Nodes(0).ImageIndex
                                          Images = B.TreeView1.ImageList.Images.Count
                                          Size = B.TreeView1.ImageList.ImageSize.Width
-                                         M.Close()
                                      End Sub)
                               F.Button12.PerformClick()
                               Assert.Equal(Shape(F.TreeView1.Nodes) & F.TreeView1.Nodes(0).Nodes(0).Nodes(0).ImageIndex, Seen)

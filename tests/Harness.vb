@@ -97,6 +97,15 @@ Module Harness
         Return D
     End Function
 
+    '一覧に収まらない数のファイル（ツリーではそれぞれがルートになる）
+    Public Function ManyFiles(ByVal Count As Integer) As String()
+        Dim D = TempDir()
+        Return Enumerable.Range(1, Count).Select(Function(n)
+                                                     IO.File.WriteAllText(D & "/z" & n & ".txt", "")
+                                                     Return D & "/z" & n & ".txt"
+                                                 End Function).ToArray
+    End Function
+
     'ツリーを「名前(種類)」の入れ子の文字列にする。種類は Tag(0)：A フォルダ、B ファイル、C シート、D 追加
     Public Function Shape(ByVal Nodes As TreeNodeCollection) As String
         Return String.Join(",", Nodes.Cast(Of TreeNode).Select(Function(n) n.Text & "(" & CType(n.Tag, String())(0) & ")" & _

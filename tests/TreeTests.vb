@@ -40,6 +40,19 @@ Public Class TreeTests
                                             F.TreeView1.SelectedNode = Top.Nodes(3)
                                             F.MenuItem9.PerformClick()
                                             Assert.Equal("Top(A)[b.txt(B)[新規ノード(D)],メモ(D),新規ノード(D),a.txt(B)]", Shape(F.TreeView1.Nodes))
+                                            '自分の３階層下へは、子・孫と同じく移動しない
+                                            F.TreeView1.SelectedNode = Top.Nodes(0).Nodes(0)
+                                            F.MenuItem4.PerformClick()
+                                            F.MenuItem4.PerformClick()
+                                            F.TreeView1.SelectedNode = Top.Nodes(0)
+                                            Reply(DialogResult.OK)
+                                            F.MenuItem6.PerformClick()
+                                            F.TreeView1.SelectedNode = Top.Nodes(0).Nodes(0).Nodes(0).Nodes(0)
+                                            F.MenuItem8.PerformClick()
+                                            F.MenuItem9.PerformClick()
+                                            Assert.Equal("Top(A)[b.txt(B)[新規ノード(D)[新規ノード(D)[新規ノード(D)]]],メモ(D),新規ノード(D),a.txt(B)]", Shape(F.TreeView1.Nodes))
+                                            F.TreeView1.SelectedNode = Top.Nodes(1)
+                                            F.MenuItem8.PerformClick()
                                             '削除：子の無いノードはそのまま確認、キャンセルでは消えず、子のあるノードは別の確認。空になるとメニューが使えなくなる
                                             F.TreeView1.SelectedNode = Top.Nodes(3)
                                             Reply(DialogResult.OK)
@@ -51,22 +64,28 @@ Public Class TreeTests
                                             Assert.Equal(1, F.TreeView1.Nodes.Count)
                                             Reply(DialogResult.OK)
                                             F.MenuItem5.PerformClick()
-                                            Assert.Equal({"移動先を選択し、【右クリック→ここに移動】を実行して下さい", "移動先を選択し、【右クリック→ここに移動】を実行して下さい",
+                                            Assert.Equal({"移動先を選択し、【右クリック→ここに移動】を実行して下さい", "移動先を選択し、【右クリック→ここに移動】を実行して下さい", "移動先を選択し、【右クリック→ここに移動】を実行して下さい",
                                                           "『a.txt』を削除します。", "『Top』以下の項目も削除されます", "『Top』以下の項目も削除されます"}, Messages)
                                             Assert.Equal(0, F.TreeView1.Nodes.Count)
                                             Assert.Equal({False, False, False}, {F.MenuItem1.Enabled, F.MenuItem5.Enabled, F.MenuItem6.Enabled})
+                                            '空のツリーは出力しない
+                                            Dim Out = TempDir() & "/out.csv"
+                                            Export(F, 0, Out)
+                                            Assert.False(IO.File.Exists(Out))
                                         End Sub)
     End Sub
 
     <Fact>
     Public Sub SearchPanel()
-        Run({Folder("Alpha.txt", "beta.csv", "gamma.txt")}, Sub(F)
+        Run({Folder("Alpha.txt", "beta.csv", "gamma.txt")}.Concat(ManyFiles(30)).ToArray, Sub(F)
                                                                F.Button4.PerformClick()
                                                                Assert.Equal({"720", "≪≪検索画面を閉じる"}, {CStr(F.Width), F.Button4.Text})
                                                                '追加したノードは検索されない
                                                                F.TreeView1.SelectedNode = F.TreeView1.Nodes(0)
                                                                F.MenuItem4.PerformClick()
                                                                F.TextBox1.Text = "^alpha" & ChrW(&H3000) & "csv$ 新規"
+                                                               '一覧を下までスクロールしても、検索は最初のルートから
+                                                               F.TreeView1.TopNode = F.TreeView1.Nodes(30)
                                                                F.Button5.PerformClick()
                                                                Assert.Equal(vbCrLf & "検索結果　　1件見つかりました", F.Label2.Text)
                                                                F.CheckBox2.Checked = True
