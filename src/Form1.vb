@@ -273,7 +273,7 @@ Public Class Form1
         Dim afr As System.IO.DirectoryInfo
         Dim MsgX As String
 
-        '途中経過表示2007.11.2
+        '途中経過表示
         ToriCnt += 1
         ' ToriCnt is shared by files and folders. The status text refreshes once every 150 items.
         If ToriCnt = 150 Then
@@ -317,7 +317,7 @@ Public Class Form1
         Dim node As New TreeNode
         Dim node2 As TreeNode
 
-        '途中経過表示2007.11.2
+        '途中経過表示
         ToriCnt += 1
         If ToriCnt = 150 Then
             Label6.Text = TextX & "を取り込み中・・・・・"
@@ -517,7 +517,6 @@ Public Class Form1
         Dim j As Integer 'No使用時
         Dim p As Integer
 
-        '20070926追加分
         Dim DPstr As String
         Dim ii As Integer
         Dim kk As Integer
@@ -625,7 +624,6 @@ Public Class Form1
         Dim FIS As System.IO.FileInfo
         Dim strZ As String
 
-        '企画書関連１２月集配信用（２００７．１２月追加）
         ijx = 0
         Strs(0, 0) = "ファイル名称"
         ' Size is always the first info column at MDx+1. The others follow the order of Komoku.
@@ -1771,7 +1769,6 @@ Public Class Form1
 
         MRComObject(WhCnt)
         xla.Quit()
-        'complete
         MRComObject(xla)
         GC.Collect()
     End Sub
