@@ -28,7 +28,7 @@ Public Class Form1
     Dim OKflag As Integer     'チェック時に使用
     Dim NewCnt As Integer     '新規追加によるＩＤ
     Dim DelCnt As Integer     '削除時によるＩＤ
-    Dim NowINdex As Integer   '最後に選択されていたノード
+    Dim NowIndex As Integer   '最後に選択されていたノード
     Dim Mindex As Integer     'アイコン指定数値
     Dim STFlag As Boolean    'topノード
     Dim Para As Boolean      '起動パラメータ( True:ダイレクト起動）
@@ -46,7 +46,7 @@ Public Class Form1
     Dim TMaker As Boolean
     Dim TKind As Boolean
     Dim Filstr As String
-    Dim DirNamsan() As String
+    Dim DropNames() As String
     Dim ToriFLG As Integer
     Dim Filters As New Filters
     'ファイルカウント用
@@ -125,7 +125,7 @@ Public Class Form1
             STFlag = False  'topノード
             RTFlag = False
             OKF = False
-            NowINdex = 0
+            NowIndex = 0
             If Para Then
                 Me.Show()
                 Label1.Text = "取り込み中・・・・・" & vbCrLf & "しばらくお待ち下さい・・・・・"
@@ -158,7 +158,7 @@ Public Class Form1
         If Not e.Data.GetDataPresent(DataFormats.FileDrop) Then Return
         ' Dropped paths are only stored here. Import starts when MenuItem11 or MenuItem12 is
         ' chosen from the menu, and "キャンセル" leaves them unused.
-        DirNamsan = CType(e.Data.GetData(DataFormats.FileDrop), String())
+        DropNames = CType(e.Data.GetData(DataFormats.FileDrop), String())
 
         'Treeviewのマウスカーソルの位置にコンテキストメニューを表示する
         Dim Mp As Point
@@ -182,7 +182,7 @@ Public Class Form1
         Dim UB As Integer
         Dim di As System.IO.DirectoryInfo
 
-        Dim IniNDE As New TreeNode
+        Dim IniNode As New TreeNode
 
         ' With nothing selected, every dropped item starts at the root.
         If TreeView1.SelectedNode Is Nothing Then
@@ -195,7 +195,7 @@ Public Class Form1
         ' node as the parent for the whole drop.
         If STFlag = True Then
             If ToriFLG = 1 Then
-                IniNDE = TreeView1.SelectedNode
+                IniNode = TreeView1.SelectedNode
             Else
                 STFlag = False
             End If
@@ -215,7 +215,7 @@ Public Class Form1
                 STFlag = False
             End If
 
-            TreeView1.SelectedNode = IniNDE
+            TreeView1.SelectedNode = IniNode
 
             ' For a three-character drive root such as "C:\", only the first two characters are
             ' used.
@@ -398,7 +398,7 @@ Public Class Form1
     Private Sub addChDir(ByVal TextX As String)
 
         Dim tdi As System.IO.DirectoryInfo
-        Dim di As String
+        Dim DirName As String
         Dim node As New TreeNode
 
         Label6.Text = TextX & "を取り込み中・・・・・"
@@ -407,12 +407,12 @@ Public Class Form1
 
         tdi = New System.IO.DirectoryInfo(TextX)
 
-        di = IO.Path.GetFileName(TextX)
+        DirName = IO.Path.GetFileName(TextX)
         ' A drive root has an empty file name, so the label is the drive letter and colon.
-        If di = "" Then
+        If DirName = "" Then
             node.Text = TextX.Substring(0, 2)
         Else
-            node.Text = di
+            node.Text = DirName
         End If
         Dim TagX(2) As String
         TagX(0) = "A"
@@ -618,9 +618,9 @@ Public Class Form1
         Loop
         DPstr = "　　│　　"
 
-        Dim JBO() As String
+        Dim TextParts() As String
 
-        Dim tt As Object
+        Dim TagX As String()
         Dim FIS As System.IO.FileInfo
         Dim strZ As String
 
@@ -669,10 +669,10 @@ Public Class Form1
                 If Mid(node.FullPath, Wkx, 1) = "\" Then xx += 1
             Next
 
-            tt = CType(node.Tag, String())
+            TagX = CType(node.Tag, String())
             'ファイル項目追加
-            If tt(0) = "B" Then
-                FIS = New IO.FileInfo(tt(1))
+            If TagX(0) = "B" Then
+                FIS = New IO.FileInfo(TagX(1))
                 ijy = 0
                 If TSize = True Then
                     ijy += 1
@@ -713,12 +713,12 @@ Public Class Form1
             End If
             ' Folder copy creates PathX\FullPath for every "A" node only. Files, sheets and added
             ' nodes produce no folder, and no file contents are copied.
-            If TOut = 7 And tt(0) = "A" Then
+            If TOut = 7 And TagX(0) = "A" Then
                 'フォルダを作成する（コピー用）
                 System.IO.Directory.CreateDirectory(PathX & "\" & node.FullPath)
             End If
-            JBO = node.Text.Split(",")
-            If UBound(JBO) > 0 And TOut = 1 Then
+            TextParts = node.Text.Split(",")
+            If UBound(TextParts) > 0 And TOut = 1 Then
                 ' Only CSV output wraps a name containing a comma in double quotes. Other formats
                 ' keep the text as is.
                 Strs(p, xx - 1) = """" & node.Text & """"
@@ -727,8 +727,8 @@ Public Class Form1
             End If
 
             Winfo(p, 0) = xx
-            Winfo(p, 1) = tt(1)
-            Winfo(p, 2) = tt(0)
+            Winfo(p, 1) = TagX(1)
+            Winfo(p, 2) = TagX(0)
 
             Winfo(p, 3) = node.FullPath
 
@@ -930,11 +930,11 @@ Public Class Form1
     End Function
 
     '初回起動時にReadMeを表示する
-    Private Sub ReadMeKidou(ByVal WWP As String)
+    Private Sub ReadMeKidou(ByVal AppDir As String)
         MsgBox("初回のみReadMeを起動します。注意事項をご確認ください。", MsgBoxStyle.Information)
-        Process.Start(WWP & "\ReadMe.rtf")
+        Process.Start(AppDir & "\ReadMe.rtf")
         ' Writes the empty marker file so later launches skip the ReadMe.
-        Dim sw As New System.IO.StreamWriter(WWP & "\FUP", False, System.Text.Encoding.GetEncoding(932))
+        Dim sw As New System.IO.StreamWriter(AppDir & "\FUP", False, System.Text.Encoding.GetEncoding(932))
         sw.Close()
     End Sub
 
@@ -1234,15 +1234,15 @@ Public Class Form1
         Dim topnode As TreeNode
         Dim KeyArgs() As String
         Dim workpos As TreeNode
-        Dim vbsTYPE(2) As Char
+        Dim Separators(2) As Char
 
         If TextBox1.Text = "" Then Exit Sub
 
-        vbsTYPE(0) = " "c
-        vbsTYPE(1) = ChrW(&H3000)
+        Separators(0) = " "c
+        Separators(1) = ChrW(&H3000)
         ' Splits on both the ASCII space and the full-width space. Two spaces in a row give an
         ' empty term, which matches every node.
-        KeyArgs = TextBox1.Text.Split(vbsTYPE)
+        KeyArgs = TextBox1.Text.Split(Separators)
 
         i = UBound(KeyArgs)
 
@@ -1265,11 +1265,11 @@ Public Class Form1
 
                 EndFlg = False
 
-                Dim tt As Object
-                tt = CType(TreeView1.SelectedNode.Tag, String())
+                Dim TagX As String()
+                TagX = CType(TreeView1.SelectedNode.Tag, String())
                 ' Added nodes ("D") are never listed. A node matching several terms is listed once
                 ' because of Exit For.
-                If tt(0) <> "D" Then
+                If TagX(0) <> "D" Then
                     Dim Fichoice(2) As String
                     'ファイルシート以外を検索抽出
                     For j = 0 To i
@@ -1285,7 +1285,7 @@ Public Class Form1
                         ' Catch reports it, and the search ends.
                         If System.Text.RegularExpressions.Regex.IsMatch(HitS, KeyArgs(j)) Then
                             Fichoice(0) = TreeView1.SelectedNode.Text
-                            Fichoice(1) = tt(1)
+                            Fichoice(1) = TagX(1)
                             ' ListBox1 and KList are filled in step, so the same index holds a
                             ' node's name and its path.
                             ListBox1.Items.Add(Fichoice(0))
@@ -1369,9 +1369,9 @@ Public Class Form1
         End If
 
         Dim kidou As String
-        Dim tt As Object
-        tt = CType(TreeView1.SelectedNode.Tag, String())
-        kidou = CStr(tt(1))
+        Dim TagX As String()
+        TagX = CType(TreeView1.SelectedNode.Tag, String())
+        kidou = CStr(TagX(1))
 
         Try
             Dim ips As System.Diagnostics.Process = System.Diagnostics.Process.Start(kidou)
@@ -1442,15 +1442,15 @@ Public Class Form1
         ' A value above 0 means the key is already cached, so the shell lookup is skipped.
         If Mindex > 0 Then Exit Sub
         Dim h As IntPtr
-        Dim i As IntPtr
-        Dim webError As Integer
+        Dim hIcon As IntPtr
+        Dim iconIndex As Integer
         'アプリケーションのイメージがロードされているモジュール（DLLなど）
         'の番号を取得する
         h = GetHINSTANCE( _
             System.Reflection.Assembly.GetExecutingAssembly.GetModules()(0))
         'ShellAPIを使用し、関連付けられているアイコンの取得
-        i = ExtractAssociatedIcon(h, TextX, webError)
-        Dim ico As System.Drawing.Icon = System.Drawing.Icon.FromHandle(i)
+        hIcon = ExtractAssociatedIcon(h, TextX, iconIndex)
+        Dim ico As System.Drawing.Icon = System.Drawing.Icon.FromHandle(hIcon)
         ' ImageList1 and ImageList2 must grow together so one index picks the same icon in the
         ' tree and in the enlarged view.
         ImageList1.Images.Add(ico)
@@ -1523,7 +1523,7 @@ Public Class Form1
                 CDats.ReadXml(Str_Path & "Sets.xml")
                 CDats.GetXml()
 
-            Catch exs As Exception
+            Catch ex As Exception
                 MsgBox("設定ファイルが見つかりません", MsgBoxStyle.Critical, Nothing)
                 Exit Sub
             End Try
@@ -1566,9 +1566,9 @@ Public Class Form1
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
 
-        Dim sfd As New Setting
-        sfd.ShowDialog(Me)
-        sfd.Dispose()
+        Dim Setf As New Setting
+        Setf.ShowDialog(Me)
+        Setf.Dispose()
         '設定の再読み込み
         Call XmlGet()
     End Sub
@@ -1638,7 +1638,7 @@ Public Class Form1
         TreeView1.AllowDrop = False
 
         Me.Activate()
-        Call Torikomi(DirNamsan)
+        Call Torikomi(DropNames)
         MenuItem1.Enabled = True
         MenuItem5.Enabled = True
         MenuItem6.Enabled = True
@@ -1696,19 +1696,19 @@ Public Class Form1
         Dim xla As New Excel.Application
         Dim xlw As Excel.Workbook
         Dim xlsh As Excel.Worksheet
-        Dim KSh As Excel.Sheets
-        Dim WhCnt As Excel.Workbooks
-        Dim SeRCN As String
+        Dim xlsheets As Excel.Sheets
+        Dim xlbooks As Excel.Workbooks
+        Dim RngAddr As String
         Dim RngX As Excel.Range
         Dim MpathX As String
-        WhCnt = xla.Workbooks
-        xlw = WhCnt.Add
-        KSh = xlw.Worksheets
-        xlsh = KSh.Item(1)
+        xlbooks = xla.Workbooks
+        xlw = xlbooks.Add
+        xlsheets = xlw.Worksheets
+        xlsh = xlsheets.Item(1)
         xla.Visible = False
-        SeRCN = "A1:Z" & CStr(TreeView1.GetNodeCount(True) + 1)
+        RngAddr = "A1:Z" & CStr(TreeView1.GetNodeCount(True) + 1)
 
-        RngX = xlsh.Range(SeRCN)
+        RngX = xlsh.Range(RngAddr)
         ' Assigns the whole 2-D array in one call. The row count of the range must match the first
         ' dimension of Strs.
         RngX.Value = Strs
@@ -1763,11 +1763,11 @@ Public Class Form1
         MRComObject(xlsh)
 
 
-        MRComObject(KSh)
+        MRComObject(xlsheets)
         xlw.Close(False)
         MRComObject(xlw)
 
-        MRComObject(WhCnt)
+        MRComObject(xlbooks)
         xla.Quit()
         MRComObject(xla)
         GC.Collect()
@@ -1780,10 +1780,10 @@ Public Class Form1
             ' ignored, and any error is swallowed.
             If Not objCom Is Nothing AndAlso _
                 System.Runtime.InteropServices.Marshal.IsComObject(objCom) Then
-                Dim objTemp As Integer
+                Dim RefCount As Integer
                 Do
-                    objTemp = System.Runtime.InteropServices.Marshal.ReleaseComObject(objCom)
-                Loop While objTemp > 0
+                    RefCount = System.Runtime.InteropServices.Marshal.ReleaseComObject(objCom)
+                Loop While RefCount > 0
             End If
         Catch
 
@@ -1803,7 +1803,7 @@ Public Class Form1
             CDats.ReadXml(Str_Path & "Sets.xml")
             CDats.GetXml()
 
-        Catch exs As Exception
+        Catch ex As Exception
             MsgBox("設定ファイルが見つかりません", MsgBoxStyle.Critical, Nothing)
             Exit Sub
         End Try
@@ -1902,11 +1902,11 @@ Public Class Form1
     End Sub
 
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
-        Dim Bg As FolderCHK
+        Dim Fc As FolderCHK
 
-        Bg = New FolderCHK
-        Bg.ShowDialog()
-        Bg.Dispose()
+        Fc = New FolderCHK
+        Fc.ShowDialog()
+        Fc.Dispose()
 
     End Sub
 
