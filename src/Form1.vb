@@ -162,7 +162,6 @@ Public Class Form1
 
         'Treeviewのマウスカーソルの位置にコンテキストメニューを表示する
         Dim Mp As Point
-        Mp = New Point
         Mp = MousePosition
         Mp.X = Mp.X - Me.Location.X - 20
         Mp.Y = Mp.Y - Me.Location.Y - 40
@@ -477,17 +476,14 @@ Public Class Form1
 
         Dim cn As ADODB.Connection
         Dim cnRS As ADODB.Recordset
-        Dim strConnection As String
         Dim strSheet As String
 
         cn = New ADODB.ConnectionClass
         cnRS = New ADODB.RecordsetClass
         sheetlist.Items.Clear()
 
-        strConnection = ExText
-
         cn.Mode = ConnectModeEnum.adModeRead
-        cn.Open("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strConnection _
+        cn.Open("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & ExText _
         & ";Extended Properties=Excel 8.0;", "", "", -1)
         ' Sheet tables end with "$" or come quoted as "'name$'". The quotes are trimmed first,
         ' then "$", so "'My Sheet$'" becomes "My Sheet". Names without either ending are skipped.
@@ -890,11 +886,9 @@ Public Class Form1
 
         Label1.Text = "作成完了"
 
-        Dim ip As System.Diagnostics.Process
-
         If TOut <> 7 Then
             If MsgBox("作成したファイルを起動しますか？", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                ip = System.Diagnostics.Process.Start(PathX)
+                System.Diagnostics.Process.Start(PathX)
             End If
         End If
 
@@ -1227,7 +1221,6 @@ Public Class Form1
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         '検索開始
 
-        Dim EndFlg As Boolean
         Dim j As Integer
         Dim i As Integer
         Dim hitcnt As Integer
@@ -1263,14 +1256,11 @@ Public Class Form1
         Try
             Do While 0 = 0
 
-                EndFlg = False
-
                 Dim TagX As String()
                 TagX = CType(TreeView1.SelectedNode.Tag, String())
                 ' Added nodes ("D") are never listed. A node matching several terms is listed once
                 ' because of Exit For.
                 If TagX(0) <> "D" Then
-                    Dim Fichoice(2) As String
                     'ファイルシート以外を検索抽出
                     For j = 0 To i
                         Dim HitS As String
@@ -1284,12 +1274,10 @@ Public Class Form1
                         ' Each term is a regular expression. An invalid pattern throws, the outer
                         ' Catch reports it, and the search ends.
                         If System.Text.RegularExpressions.Regex.IsMatch(HitS, KeyArgs(j)) Then
-                            Fichoice(0) = TreeView1.SelectedNode.Text
-                            Fichoice(1) = TagX(1)
                             ' ListBox1 and KList are filled in step, so the same index holds a
                             ' node's name and its path.
-                            ListBox1.Items.Add(Fichoice(0))
-                            KList.Items.Add(Fichoice(1))
+                            ListBox1.Items.Add(TreeView1.SelectedNode.Text)
+                            KList.Items.Add(TagX(1))
                             hitcnt += 1
                             Exit For
                         End If
@@ -1345,7 +1333,7 @@ Public Class Form1
         kidou = CStr(KList.SelectedItem)
         Try
 
-            Dim ips As System.Diagnostics.Process = System.Diagnostics.Process.Start(kidou)
+            System.Diagnostics.Process.Start(kidou)
         Catch exi As Exception
             MsgBox("起動出来ないデータです。", MsgBoxStyle.Exclamation, Nothing)
         End Try
@@ -1371,10 +1359,10 @@ Public Class Form1
         Dim kidou As String
         Dim TagX As String()
         TagX = CType(TreeView1.SelectedNode.Tag, String())
-        kidou = CStr(TagX(1))
+        kidou = TagX(1)
 
         Try
-            Dim ips As System.Diagnostics.Process = System.Diagnostics.Process.Start(kidou)
+            System.Diagnostics.Process.Start(kidou)
         Catch exi As Exception
             MsgBox("起動出来ないデータです。", MsgBoxStyle.Exclamation, Nothing)
         End Try
@@ -1700,7 +1688,6 @@ Public Class Form1
         Dim xlbooks As Excel.Workbooks
         Dim RngAddr As String
         Dim RngX As Excel.Range
-        Dim MpathX As String
         xlbooks = xla.Workbooks
         xlw = xlbooks.Add
         xlsheets = xlw.Worksheets
@@ -1714,7 +1701,6 @@ Public Class Form1
         RngX.Value = Strs
         MRComObject(RngX)
         If Wtout = 5 Or Wtout = 6 Then
-            Dim RngD As Excel.Range = Nothing
             Dim CellsX As Excel.Range
             Dim ii As Integer
             Dim jj As Integer
@@ -1742,20 +1728,16 @@ Public Class Form1
                         Else
                             xlsh.Hyperlinks.Add(CellsX(ii, jj), Winfo(ii - 1, 3), , Winfo(ii - 1, 3), Strs(ii - 1, jj - 1))
                         End If
-                        MRComObject(RngD)
                     End If
                 Next
             Next
             MRComObject(CellsX)
-            MRComObject(RngD)
         End If
-
-        MpathX = WMpath
 
         ' Alerts are off only around SaveAs, so saving over an existing file does not wait on a
         ' prompt.
         xla.DisplayAlerts = False
-        xlsh.SaveAs(MpathX)
+        xlsh.SaveAs(WMpath)
 
         xla.DisplayAlerts = True
         ' Every COM object taken from Excel is released, the workbook is closed unsaved after
@@ -1839,12 +1821,11 @@ Public Class Form1
 
     Private Function fGetFormatByteSize(ByVal myFileSize As Decimal) As String
         Dim filesize As String
-        Dim myReturn As Integer
         ' 64 NUL characters form the buffer for the ANSI call, and the trailing NULs are trimmed
         ' from the result.
-        filesize = New String(Convert.ToChar(0), 64)
-        myReturn = StrFormatByteSize64A(Convert.ToInt64(myFileSize), filesize, filesize.Length)
-        fGetFormatByteSize = filesize.TrimEnd(Convert.ToChar(0))
+        filesize = New String(ControlChars.NullChar, 64)
+        StrFormatByteSize64A(Convert.ToInt64(myFileSize), filesize, filesize.Length)
+        fGetFormatByteSize = filesize.TrimEnd(ControlChars.NullChar)
     End Function
     <DllImportAttribute("SHLWAPI.DLL", CharSet:=CharSet.Ansi, ExactSpelling:=True, SetLastError:=True)> _
     Private Shared Function StrFormatByteSize64A(ByVal qdw As Long, _
@@ -1866,8 +1847,8 @@ Public Class Form1
         Bg = New bigf
 
         Dim i As Integer
-        Dim Tvnode As New TreeNode
-        Dim CurNode As New TreeNode
+        Dim Tvnode As TreeNode
+        Dim CurNode As TreeNode
 
         CurNode = TreeView1.Nodes(0)
         TreeView1.SelectedNode = CurNode
@@ -1884,12 +1865,7 @@ Public Class Form1
         Bg.WIG.Images.Clear()
         Bg.ImageList1.Images.Clear()
 
-        Dim imgSize As New System.Drawing.Size
-
-        imgSize.Width = 64
-        imgSize.Height = 64
-
-        Bg.WIG.ImageSize = imgSize
+        Bg.WIG.ImageSize = ImageList2.ImageSize
 
         For i = 0 To ImageList2.Images.Count - 1
             Bg.WIG.Images.Add(ImageList2.Images.Item(i))
